@@ -1,0 +1,5 @@
+''' <summary>How XList shows its items.</summary>
+Public Enum XListType
+    ListBox
+    DropDownList
+End Enum
