@@ -127,7 +127,7 @@ Public Class WebForm1
         Catch ex As Exception
             ' Response.Write here runs before the page renders, so the message appears ahead of
             ' the page markup.
-            Me.Response.Write(ex.Message)
+            Me.Response.Write(Me.Server.HtmlEncode(ex.Message))
             Return
 
         End Try

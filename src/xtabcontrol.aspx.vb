@@ -48,8 +48,8 @@ Public Class XTabControl
             End If
             Me.txtInnerHeight.Text = sInnerHeight
 
-            Me.txtForeColor.Text = Me.XTabControl1.Tabs(0).ForeColor.Name
-            Me.txtBackColor.Text = Me.XTabControl1.Tabs(0).BackColor.Name
+            Me.txtForeColor.Text = System.Drawing.ColorTranslator.ToHtml(Me.XTabControl1.Tabs(0).ForeColor)
+            Me.txtBackColor.Text = System.Drawing.ColorTranslator.ToHtml(Me.XTabControl1.Tabs(0).BackColor)
             Me.txtTabText.Text = Me.XTabControl1.Tabs(0).Text
 
         End If
@@ -88,7 +88,7 @@ Public Class XTabControl
             Me.XTabControl1.Tabs(0).Text = Me.txtTabText.Text
 
         Catch ex As Exception
-            Me.Response.Write(ex.Message)
+            Me.Response.Write(Me.Server.HtmlEncode(ex.Message))
             Return
 
         End Try

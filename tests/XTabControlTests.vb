@@ -20,6 +20,8 @@ Public Class XTabControlTests
         Assert.StartsWith(Assert.Throws(Of FormatException)(Function() Unit.Parse("abc")).Message & "<!DOCTYPE html>", sPage)
         Assert.DoesNotContain("tabGeneral", sPage)
         Assert.Contains("<div id=""tabChoice"">", sPage)
+        Assert.StartsWith("Conversion from string &quot;1&amp;2&quot; to type &#39;Integer&#39; is not valid.<!DOCTYPE html>",
+                          Site.Update("xtabcontrol.aspx", "txtTabsPerRow=1&2"))
     End Sub
 
     <Fact>

@@ -17,7 +17,7 @@ Public Class XTableTests
 
         ' Height fails after FreezeLeft is applied and before Width is.
         sPage = Site.Update("webform1.aspx", "txtFreezeLeft=3", "txtHeight=abc", "txtWidth=500")
-        Assert.StartsWith("Conversion from string ""abc"" to type 'Integer' is not valid.<!DOCTYPE html>", sPage)
+        Assert.StartsWith("Conversion from string &quot;abc&quot; to type &#39;Integer&#39; is not valid.<!DOCTYPE html>", sPage)
         Assert.Contains("tr>:nth-child(-n+3){position:sticky", sPage)
         Assert.Matches("<table id=""XTable1""[^>]*width:600px;", sPage)
     End Sub
