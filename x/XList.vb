@@ -40,7 +40,7 @@ Public Class XList
 
     Protected Overrides Sub Render(ByVal writer As HtmlTextWriter)
         If Me.Scrolls Then
-            writer.AddStyleAttribute("overflow-x", "auto")
+            writer.AddStyleAttribute(HtmlTextWriterStyle.OverflowX, "auto")
             If Not Me.Width.IsEmpty Then
                 writer.AddStyleAttribute(HtmlTextWriterStyle.Width, Me.Width.ToString)
             End If
